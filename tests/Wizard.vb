@@ -32,6 +32,33 @@ Public Module Wizard
         Return Sub(form) form.DialogResult = result
     End Function
 
+    ''' <summary>Presses the button of that name on the form.</summary>
+    Public Function Click(name As String) As Action(Of Form)
+        Return Sub(form) DirectCast(form.Controls(name), Button).PerformClick()
+    End Function
+
+    ''' <summary>Types the values into a stand-in's text boxes, in order, and presses its OK.</summary>
+    Public Function Type(ParamArray values() As String) As Action(Of Form)
+        Return Sub(form)
+                   For i As Integer = 0 To values.Length - 1
+                       form.Controls("txt" & i).Text = values(i)
+                   Next
+                   DirectCast(form.AcceptButton, Button).PerformClick()
+               End Sub
+    End Function
+
+    ''' <summary>The ids of the processes whose command line names the program.</summary>
+    Public Function Processes(program As String) As List(Of Integer)
+        Dim ids As New List(Of Integer)
+        For Each p As Process In Process.GetProcesses()
+            Try
+                If File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains(program) Then ids.Add(p.Id)
+            Catch ex As IOException
+            End Try
+        Next
+        Return ids
+    End Function
+
     ''' <summary>
     ''' Runs the action. Each form or message box that comes to the top gets the next answer; once
     ''' they run out, message boxes get OK and forms Cancel, so that the wizard ends. Returns what

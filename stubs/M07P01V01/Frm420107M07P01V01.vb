@@ -1,0 +1,16 @@
+' Stand-in for the printer setting 420107M07P01V01.exe, which is not in this repository: shows the
+' yprins context that the wizard loaded, with OK and Cancel.
+Public Class Frm420107M07P01V01
+    Inherits Z01I01V01.BaseControl
+
+    Public Sub New()
+        StandIn.Layout(Me, "プリンタ設定", Nothing)
+        Controls.Add(New Label With {.Text = StandIn.Context(), .Location = New Point(10, 30), .AutoSize = True})
+    End Sub
+
+    <STAThread()>
+    Public Shared Sub Main()
+        Application.Run(New Frm420107M07P01V01)
+    End Sub
+
+End Class
