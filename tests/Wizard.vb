@@ -32,9 +32,9 @@ Public Module Wizard
         Return Sub(form) form.DialogResult = result
     End Function
 
-    ''' <summary>Presses the button of that name on the form.</summary>
+    ''' <summary>Presses the button of that name on the form, once the timer's turn is over.</summary>
     Public Function Click(name As String) As Action(Of Form)
-        Return Sub(form) DirectCast(form.Controls(name), Button).PerformClick()
+        Return Sub(form) form.BeginInvoke(New MethodInvoker(AddressOf DirectCast(form.Controls(name), Button).PerformClick))
     End Function
 
     ''' <summary>Types the values into a stand-in's text boxes, in order, and presses its OK.</summary>
@@ -43,7 +43,7 @@ Public Module Wizard
                    For i As Integer = 0 To values.Length - 1
                        form.Controls("txt" & i).Text = values(i)
                    Next
-                   DirectCast(form.AcceptButton, Button).PerformClick()
+                   form.BeginInvoke(New MethodInvoker(AddressOf DirectCast(form.AcceptButton, Button).PerformClick))
                End Sub
     End Function
 

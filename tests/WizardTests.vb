@@ -30,7 +30,7 @@ Public Class WizardTests
             Assert.StartsWith("ゆうプリRの初期設定を終了しますがよろしいですか", seen(4))
             Assert.Equal("M1,P1,U1,Name1", File.ReadAllText(YprinsPath).TrimEnd())
             Assert.Equal({"M1,P1,U1,Name1", "M1,P1,U1,Name1"}, contexts)
-            Assert.NotEmpty(Processes(Menu))
+            Assert.True(Threading.SpinWait.SpinUntil(Function() Processes(Menu).Any(), 5000))
         Finally
             For Each id In Processes(Menu)
                 Process.GetProcessById(id).Kill()
