@@ -28,10 +28,11 @@ Friend Module StandIn
         Return inputs
     End Function
 
-    ''' <summary>The yprins context that the wizard loaded into SystemContext.</summary>
-    Public Function Context() As String
-        Return "会員ID " & SystemContext.ComMemberID & " / PC ID " & SystemContext.ComPcID &
-               " / ユーザー " & SystemContext.LoginUserID & " " & SystemContext.LoginUserNM
-    End Function
+    ''' <summary>Shows on the form the yprins context that the wizard loaded into SystemContext.</summary>
+    Public Sub ShowContext(form As Form)
+        form.Controls.Add(New Label With {.Location = New Point(10, 30), .AutoSize = True,
+                          .Text = "会員ID " & SystemContext.ComMemberID & " / PC ID " & SystemContext.ComPcID &
+                                  " / ユーザー " & SystemContext.LoginUserID & " " & SystemContext.LoginUserNM})
+    End Sub
 
 End Module

@@ -4,9 +4,9 @@ Public Class StandInProgram
 
     <STAThread()>
     Public Shared Sub Main()
-        Dim name As String = IO.Path.GetFileName(Application.ExecutablePath)
-        Dim form As New Form With {.Text = name & " (stand-in)", .ClientSize = New Size(320, 60)}
-        form.Controls.Add(New Label With {.Text = name & " (stand-in)", .Location = New Point(10, 20), .AutoSize = True})
+        Dim name As String = IO.Path.GetFileName(Application.ExecutablePath) & " (stand-in)"
+        Dim form As New Form With {.Text = name, .ClientSize = New Size(320, 60)}
+        form.Controls.Add(New Label With {.Text = name, .Location = New Point(10, 20), .AutoSize = True})
         Application.Run(form)
     End Sub
 

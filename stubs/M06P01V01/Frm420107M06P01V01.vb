@@ -5,7 +5,7 @@ Public Class Frm420107M06P01V01
 
     Public Sub New()
         StandIn.Layout(Me, "使用ラベル設定", Nothing)
-        Controls.Add(New Label With {.Text = StandIn.Context(), .Location = New Point(10, 30), .AutoSize = True})
+        StandIn.ShowContext(Me)
     End Sub
 
     <STAThread()>
