@@ -307,7 +307,7 @@ Public Class Fnc420107Z02P04V02
         '2012.10.10 メッセージの内容を変更
         Dim ret As Integer = MsgBox("ゆうプリRの初期設定を終了しますがよろしいですか" & vbNewLine & _
                                     "終了する場合は、ゆうプリRのメニューから再設定を行ってください。", _
-                                    MsgBoxStyle.OkCancel Or MsgBoxStyle.Question Or MsgBoxStyle.Critical, _
+                                    MsgBoxStyle.OkCancel Or MsgBoxStyle.Question, _
                                     "終了確認")
 
         ' Only OK confirms the abort. Cancel or closing the box returns False.

@@ -131,11 +131,13 @@ Public Class Frm420107Z02P04V02Setting0
         _ErrMsg = String.Empty
 
         stConnectionString = String.Empty
-        stConnectionString = stConnectionString + "user id=" + txtUserID.Text + ";"
-        stConnectionString = stConnectionString + "Password=" + txtPass.Text + ";"
-        stConnectionString = stConnectionString + "data source=" + txtComputerName.Text + "\" + txtInstanceID.Text + ";"
-        stConnectionString = stConnectionString + "persist security info=False;"
-        stConnectionString = stConnectionString + "initial catalog=" + txtCatalog.Text + ";"
+        Dim builder As New System.Data.SqlClient.SqlConnectionStringBuilder()
+        builder.UserID = txtUserID.Text
+        builder.Password = txtPass.Text
+        builder.DataSource = txtComputerName.Text + "\" + txtInstanceID.Text
+        builder.PersistSecurityInfo = False
+        builder.InitialCatalog = txtCatalog.Text
+        stConnectionString = builder.ConnectionString
 
         'Connectionインスタンスを生成
         Dim cn As New System.Data.SqlClient.SqlConnection(stConnectionString)

@@ -82,6 +82,7 @@ Public Class Svc420107Z02P04V02
         'システムコンテキストの初期化
         If SystemContext.Initialize = False Then
             System.Windows.Forms.Application.Exit()
+            Exit Sub
         End If
 
         'インストーラーの実行
