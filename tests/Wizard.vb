@@ -62,9 +62,11 @@ Public Module Wizard
     ''' <summary>
     ''' Runs the action. Each form or message box that comes to the top gets the next answer; once
     ''' they run out, message boxes get OK and forms Cancel, so that the wizard ends. Returns what
-    ''' was seen, in order (see Describe).</summary>
+    ''' was seen, in order (see Describe). The forms seen are disposed here, last first: Mono's
+    ''' finalizer would otherwise lay out their owners with fonts already freed.</summary>
     Public Function Run(action As Action, ParamArray answers() As Action(Of Form)) As List(Of String)
         Dim seen As New List(Of String)
+        Dim forms As New List(Of Form)
         Dim answered As Form = Nothing
         Dim timer As New Timer With {.Interval = 100}
         AddHandler timer.Tick,
@@ -72,6 +74,7 @@ Public Module Wizard
                 Dim top As Form = Application.OpenForms.Cast(Of Form)().LastOrDefault(Function(f) f.Visible)
                 If top Is Nothing OrElse top Is answered Then Return
                 answered = top
+                forms.Insert(0, top)
                 seen.Add(Describe(top))
                 If seen.Count <= answers.Length Then
                     answers(seen.Count - 1)(top)
@@ -84,6 +87,7 @@ Public Module Wizard
             action()
         Finally
             timer.Dispose()
+            forms.ForEach(Sub(form) form.Dispose())
         End Try
         Return seen
     End Function
