@@ -4,8 +4,8 @@ Public Class Fnc420107Z02P04V02
     Public Const mConfigurationFolder As String = "Configuration"
     Public Const mXmlFile As String = "Settings.xml"
 
-    Public Const exeNM_420107Z02P04V02 As String = "420107Z02P04V01.exe"
-    Public Const assemblyNM_420107Z02P04V02 As String = "jp.pelrora.LabelPrintClient.Z02P04V01.Frm420107Z02P04V01Main"
+    Public Const exeNM_420107Z02P04V01 As String = "420107Z02P04V01.exe"
+    Public Const assemblyNM_420107Z02P04V01 As String = "jp.pelrora.LabelPrintClient.Z02P04V01.Frm420107Z02P04V01Main"
 
     Public Const exeNM_420107M27P01V01 As String = "420107M27P01V01.exe"
     Public Const assemblyNM_420107M27P01V01 As String = "jp.pelrora.LabelPrintClient.M27P01V01.Frm420107M27P01V01"
@@ -29,7 +29,7 @@ Public Class Fnc420107Z02P04V02
         Dim rtnResult As String
         ' Unlike the other screens, the installer is opened without loading the yprins context
         ' first, so it runs even when that file is absent.
-        Dim otherFRM As Z01I01V01.BaseControl = GetOtherProgramForm(exeNM_420107Z02P04V02, assemblyNM_420107Z02P04V02)
+        Dim otherFRM As Z01I01V01.BaseControl = GetOtherProgramForm(exeNM_420107Z02P04V01, assemblyNM_420107Z02P04V01)
 
         If Not otherFRM Is Nothing Then
             retFRM = otherFRM.ShowDialog()
@@ -94,8 +94,8 @@ Public Class Fnc420107Z02P04V02
             writeValue &= rtnResult
             ' This is UTF-8 without a byte order mark, the same encoding
             ' LoadSystemContextDataFromYprins reads with.
-            Dim sjis As New System.Text.UTF8Encoding(False)
-            Dim sw = New System.IO.StreamWriter(yprinsPath, False, sjis)
+            Dim enc As New System.Text.UTF8Encoding(False)
+            Dim sw = New System.IO.StreamWriter(yprinsPath, False, enc)
             sw.WriteLine(writeValue)
             sw.Close()
 
@@ -281,17 +281,17 @@ Public Class Fnc420107Z02P04V02
     ''' <returns>フォーム</returns>
     ''' <remarks>各プログラムロード時に別プログラム起動の場合</remarks>
     <STAThread()> Private Function GetOtherProgramForm(ByVal exeNM As String, ByVal assemblyNM As String, Optional ByVal param As Object() = Nothing) As System.Windows.Forms.Form
-        Dim AssemblySelf As System.Reflection.Assembly = Nothing
+        Dim otherAssembly As System.Reflection.Assembly = Nothing
         Dim _form As Z01I01V01.BaseControl = Nothing
         ' Executables are resolved from Application.StartupPath, while yprins is looked up in
         ' My.Application.Info.DirectoryPath.
-        AssemblySelf = System.Reflection.Assembly.LoadFrom(System.IO.Path.Combine(Application.StartupPath, exeNM))
+        otherAssembly = System.Reflection.Assembly.LoadFrom(System.IO.Path.Combine(Application.StartupPath, exeNM))
         If param Is Nothing Then
             ' Without param the public parameterless constructor is used. With param, a
             ' constructor matching those arguments must exist.
-            _form = DirectCast(Activator.CreateInstance(AssemblySelf.GetType(assemblyNM)), Z01I01V01.BaseControl)
+            _form = DirectCast(Activator.CreateInstance(otherAssembly.GetType(assemblyNM)), Z01I01V01.BaseControl)
         Else
-            _form = DirectCast(Activator.CreateInstance(AssemblySelf.GetType(assemblyNM), param), Z01I01V01.BaseControl)
+            _form = DirectCast(Activator.CreateInstance(otherAssembly.GetType(assemblyNM), param), Z01I01V01.BaseControl)
         End If
 
         ' A missing executable, an unknown type name or a type not derived from BaseControl
