@@ -59,7 +59,7 @@ Public Class Frm420107Z02P04V02Setting0
     Private Sub btnTOROKU_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTOROKU.Click
         Dim stFilePath As String
 
-        Dim stInstallDirectory As String = CType(My.Application.Info.DirectoryPath, String)
+        Dim stInstallDirectory As String = My.Application.Info.DirectoryPath
         stFilePath = stInstallDirectory + "\Configuration\Settings.xml"     'ファイル名(フルパス)
 
         Dim ErrMsg As String = String.Empty

@@ -20,11 +20,11 @@ Public Class Frm420107Z02P04V02UserSetting
         m_Controls.Add(btnMigrationData)
 
         '同じ階層にあるファイルの存在チェック
-        Dim dirInfo As String
-        dirInfo = My.Application.Info.DirectoryPath
+        Dim dirPath As String
+        dirPath = My.Application.Info.DirectoryPath
 
-        Dim userMasterPath As String = Path.Combine(dirInfo, "420107M27P01V01.exe")
-        Dim ikotoolPath As String = Path.Combine(dirInfo, "ikotool")
+        Dim userMasterPath As String = Path.Combine(dirPath, "420107M27P01V01.exe")
+        Dim ikotoolPath As String = Path.Combine(dirPath, "ikotool")
         ' A tool missing beside this executable disables its button instead of hiding it.
         If Not File.Exists(userMasterPath) Then
             btnUserMaster.Enabled = False

@@ -4,8 +4,6 @@ Imports System.IO
 
 Public Class Svc420107Z02P04V02
 
-    Private fnc As Fnc420107Z02P04V02
-
     '-------------------------------------------------------------------------------
     '   機能：メインメソッド
     ' 
@@ -15,18 +13,18 @@ Public Class Svc420107Z02P04V02
     Public Shared Sub Main()
         System.Windows.Forms.Application.EnableVisualStyles()
 
-        Dim svcCmp102P01V04 As New Svc420107Z02P04V02
+        Dim svc As New Svc420107Z02P04V02
 
-        svcCmp102P01V04.MainSequence()
+        svc.MainSequence()
 
     End Sub
 
     Private Sub MainSequence()
         Dim dlgWk As DialogResult
-        Dim fncCmp102P01V04 As New Fnc420107Z02P04V02
+        Dim fnc As New Fnc420107Z02P04V02
         Dim blnMsgRtnWk As Boolean
         Dim iReturn As Integer
-        Dim dirInfo As String
+        Dim dirPath As String
         Dim strxmlPath As String
         Dim xmlDoc As New XmlDocument
         Dim xmlNodeList As XmlNodeList
@@ -35,10 +33,10 @@ Public Class Svc420107Z02P04V02
         blnMsgRtnWk = False
 
         '初期表示
-        dirInfo = My.Application.Info.DirectoryPath.ToString
+        dirPath = My.Application.Info.DirectoryPath
         ' Settings.xml must be in the Configuration folder under the application directory,
         ' otherwise setup stops before any step.
-        strxmlPath = dirInfo + "\Configuration\Settings.xml"
+        strxmlPath = dirPath + "\Configuration\Settings.xml"
         
         'xmlファイルの存在チェック
         If File.Exists(strxmlPath) = False Then
@@ -62,17 +60,17 @@ Public Class Svc420107Z02P04V02
         If dbType = "1" Then
             'Step0．データベース選択
             Do
-                Dim frmCmp102P01S00 = New Frm420107Z02P04V02Setting0()
-                dlgWk = frmCmp102P01S00.ShowDialog()
-                frmCmp102P01S00.Close()
-                frmCmp102P01S00 = Nothing
+                Dim frmSetting0 = New Frm420107Z02P04V02Setting0()
+                dlgWk = frmSetting0.ShowDialog()
+                frmSetting0.Close()
+                frmSetting0 = Nothing
 
                 ' Any result other than Cancel moves on. Cancel asks whether to abort, and
                 ' declining shows a new selection form.
                 If dlgWk <> DialogResult.Cancel Then
                     Exit Do
                 End If
-                If fncCmp102P01V04.MessageAbort Then
+                If fnc.MessageAbort Then
                     Exit Sub
                 End If
             Loop
@@ -86,7 +84,7 @@ Public Class Svc420107Z02P04V02
         End If
 
         'インストーラーの実行
-        iReturn = fncCmp102P01V04.ExecInstallerMain()
+        iReturn = fnc.ExecInstallerMain()
         ' A nonzero installer result sets the abort flag, which skips the user setting loop and
         ' every later step.
         If iReturn <> 0 Then
@@ -107,7 +105,7 @@ Public Class Svc420107Z02P04V02
                 frmUserSetting = Nothing
                 'ユーザー管理マスタを立ち上げる
                 If selectedData = Frm420107Z02P04V02UserSetting.cToUserMaster Then
-                    iReturn = fncCmp102P01V04.ExecUserMasterMaintenance()
+                    iReturn = fnc.ExecUserMasterMaintenance()
                     If iReturn <> 0 Then
                         Continue Do
                     Else
@@ -115,7 +113,7 @@ Public Class Svc420107Z02P04V02
                     End If
                 Else
                     'ゆうプリR移行ツールを起動
-                    iReturn = fncCmp102P01V04.ExecDataMigrationTool()
+                    iReturn = fnc.ExecDataMigrationTool()
                     If iReturn = 0 Then
                         Exit Do
                     End If
@@ -124,70 +122,70 @@ Public Class Svc420107Z02P04V02
         End If
         
         'Step1．プリンタ選択
-        Dim frmCmp102P01V02 As New Frm420107Z02P04V02Setting1()
+        Dim frmSetting1 As New Frm420107Z02P04V02Setting1()
         ' The same form instance is reused across retries because ShowDialog does not dispose it
         ' on close. blnMsgRtnWk also serves as the abort flag: once MessageAbort returns True, all
         ' remaining loops and database steps are skipped.
         Do While blnMsgRtnWk = False
 
             '画面を表示する
-            dlgWk = frmCmp102P01V02.ShowDialog()
+            dlgWk = frmSetting1.ShowDialog()
 
             '戻り値を確認
             If dlgWk = DialogResult.OK Then
                 Exit Do
             Else
-                blnMsgRtnWk = fncCmp102P01V04.MessageAbort
+                blnMsgRtnWk = fnc.MessageAbort
             End If
         Loop
 
         '画面が不要になったので破棄する
-        frmCmp102P01V02.Close()
-        frmCmp102P01V02 = Nothing
+        frmSetting1.Close()
+        frmSetting1 = Nothing
 
         'データベースの操作  
         If blnMsgRtnWk = False _
         AndAlso dlgWk = DialogResult.OK Then
-            fncCmp102P01V04.ExecLabelSetting()
+            fnc.ExecLabelSetting()
         End If
 
         'Step2．ラベルプリンタ選択を行う 
-        Dim frmCmp102P01V03 As New Frm420107Z02P04V02Setting2()
+        Dim frmSetting2 As New Frm420107Z02P04V02Setting2()
 
         ' This uses the same retry pattern as Step1: a result other than OK asks whether to abort,
         ' and declining shows the form again.
         Do While blnMsgRtnWk = False
-            dlgWk = frmCmp102P01V03.ShowDialog()
+            dlgWk = frmSetting2.ShowDialog()
             If dlgWk = DialogResult.OK Then
                 Exit Do
             Else
-                blnMsgRtnWk = fncCmp102P01V04.MessageAbort
+                blnMsgRtnWk = fnc.MessageAbort
             End If
         Loop
 
-        frmCmp102P01V03.Close()
-        frmCmp102P01V03 = Nothing
+        frmSetting2.Close()
+        frmSetting2 = Nothing
 
         'データベースの操作
         If blnMsgRtnWk = False _
         AndAlso dlgWk = DialogResult.OK Then
             'プリンタセット投入
-            fncCmp102P01V04.ExecPrinterSetting()
+            fnc.ExecPrinterSetting()
         End If
 
         'Step3．最終画面を表示する
-        Dim frmCmp102P01V04 As New Frm420107Z02P04V02SettingEnd()
+        Dim frmSettingEnd As New Frm420107Z02P04V02SettingEnd()
         Do While blnMsgRtnWk = False
-            dlgWk = frmCmp102P01V04.ShowDialog()
+            dlgWk = frmSettingEnd.ShowDialog()
             If dlgWk = DialogResult.OK Then
                 Exit Do
             Else
-                blnMsgRtnWk = fncCmp102P01V04.MessageAbort
+                blnMsgRtnWk = fnc.MessageAbort
             End If
         Loop
 
-        frmCmp102P01V04.Close()
-        frmCmp102P01V04 = Nothing
+        frmSettingEnd.Close()
+        frmSettingEnd = Nothing
 
     End Sub
 
