@@ -5,7 +5,7 @@ Imports System.Xml
 Imports jp.pelrora.LabelPrintClient.Z02P04V02
 Imports Xunit
 
-''' <summary>Jobs 2 and 3: Setting0's connection test and settings save, against the SQL Server stand-in.</summary>
+''' <summary>Setting0's connection test and settings save, against the SQL Server stand-in.</summary>
 Public Class DatabaseSettingTests
     Implements IClassFixture(Of SqlServerFixture)
 

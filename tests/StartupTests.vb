@@ -2,7 +2,7 @@ Imports jp.pelrora.LabelPrintClient.Z01I01V01.Configuration
 Imports jp.pelrora.LabelPrintClient.Z02P04V02
 Imports Xunit
 
-''' <summary>Job 1: the start-up check of Configuration\Settings.xml in MainSequence.</summary>
+''' <summary>The start-up check of Configuration\Settings.xml in MainSequence.</summary>
 Public Class StartupTests
 
     <Fact>

@@ -3,7 +3,7 @@ Imports jp.pelrora.LabelPrintClient.Z01I01V01.Configuration
 Imports jp.pelrora.LabelPrintClient.Z02P04V02
 Imports Xunit
 
-''' <summary>Jobs 4 to 9: the steps after the database step, with the stand-ins beside the tests.</summary>
+''' <summary>The steps after the database step, with the stand-ins beside the tests.</summary>
 Public Class WizardTests
 
     Private Const Menu As String = "420107K01P01V01.exe"
